@@ -1,0 +1,39 @@
+Imports System.Text
+Module mdINI
+#Region "宣言"
+    Public Const iniFilePath As String = "PanicHoger.ini"
+    Private Declare Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+    Private Declare Function GetPrivateProfileInt Lib "KERNEL32.DLL" Alias "GetPrivateProfileIntA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
+    Private Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+#End Region
+    'AppDataフォルダ内のiniファイル保存先フォルダを取得
+    Public MyDir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\PanicHoger\"
+
+    Public Sub SetINI(ByVal AppName As String, ByVal KeyName As String, ByVal Value As String)
+        Dim IniFileName As String = MyDir & iniFilePath
+        Dim ret As Integer
+        ret = WritePrivateProfileString(AppName, KeyName, Value, IniFileName)
+
+    End Sub
+
+    Public Function GetINI(ByVal AppName As String, ByVal KeyName As String) As String
+        Dim sb As StringBuilder = New StringBuilder(1024)
+        Dim retrunstr As String
+        Dim ret As Integer
+        Dim DefString As String = ""
+        Dim IniFileName As String = MyDir & iniFilePath
+        ret = GetPrivateProfileString(AppName, KeyName, DefString, sb, sb.Capacity, IniFileName)
+        retrunstr = sb.ToString()
+        Return retrunstr
+    End Function
+
+    Public Function GetIniInt(ByVal AppName As String, ByVal KeyName As String) As Integer
+        Dim DefInt As Integer = 0
+        Dim retInt As Integer
+
+        Dim IniFileName As String = MyDir & iniFilePath
+        retInt = GetPrivateProfileInt(AppName, KeyName, DefInt, IniFileName)
+        Return retInt
+    End Function
+
+End Module
