@@ -132,6 +132,57 @@ Public Class frmMain
         End If
     End Sub
 
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If My.Computer.Keyboard.ShiftKeyDown Then
+            ' Shift+press starts a new hole at the pointer; dragging sizes it.
+            PosS = e.Location
+            PosE = e.Location
+            ToukaFlg = True
+            HoleMoveFlg = 0
+        ElseIf My.Settings.svWallClickChengeFlg Then
+            ' クリックで壁紙を変更する: the same as the Space key.
+            frmMain_KeyDown(Me, New KeyEventArgs(Keys.Space))
+        End If
+    End Sub
+
+    Private Sub frmMain_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If Not ToukaFlg Then Exit Sub
+        If HoleMoveFlg = 0 Then
+            If e.Button = MouseButtons.Left Then PosE = e.Location
+        Else
+            ' The hole keeps its size and follows the pointer at its end corner.
+            PosE = e.Location
+            PosS = PosE - PosW
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The form's region is the whole form less the hole (1 an ellipse, 2 a square) while
+    ''' ToukaFlg is set.
+    ''' </summary>
+    Private Sub Hole(ByVal HoleType As Byte)
+        If Not ToukaFlg Then
+            If Me.Region IsNot Nothing Then Me.Region = Nothing
+            Exit Sub
+        End If
+        Dim rect As New Rectangle(Math.Min(PosS.X, PosE.X), Math.Min(PosS.Y, PosE.Y), Math.Abs(PosE.X - PosS.X), Math.Abs(PosE.Y - PosS.Y))
+        Dim path As New Drawing2D.GraphicsPath
+        If HoleType = 2 Then
+            path.AddRectangle(rect)
+        Else
+            path.AddEllipse(rect)
+        End If
+        Dim rgn As New Region(New Rectangle(0, 0, Me.Width, Me.Height))
+        rgn.Exclude(path)
+        Me.Region = rgn
+    End Sub
+
+    Private Sub PictureBox1_Move(ByVal sender As Object, ByVal e As EventArgs)
+        ' 透過設定: the box's bounds become the see-through area's.
+        My.Settings.svLabelPos = PictureBox1.Location
+        My.Settings.svLabelSize = PictureBox1.Size
+    End Sub
+
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Hole(HoleType)
     End Sub
@@ -155,6 +206,8 @@ Public Class frmMain
             Me.Controls.Add(PictureBox1)
             PictureBox1.Image = My.Resources.PanicHoger
             PictureBox1.BringToFront()
+            AddHandler PictureBox1.Move, AddressOf PictureBox1_Move
+            AddHandler PictureBox1.Resize, AddressOf PictureBox1_Move
         End If
         frmStanby.Activate()
 
