@@ -68,7 +68,7 @@ Public Class frmMain
                 WallCount += 1
                 If WallCount > WallMax Then WallCount = 0
                 WallFile = GetINI("WALL", "LIST" & WallCount)  '壁紙のファイル名
-                Me.BackgroundImage = Bitmap.FromFile(WallFile)
+                Me.BackgroundImage = Bitmap.FromFile(WallFile.Replace("\", IO.Path.DirectorySeparatorChar))
 
             Case Keys.NumLock
                 ' CursorDspFlg starts False, so the first NumLock hides the cursor and later
@@ -102,8 +102,10 @@ Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         On Error Resume Next
+        ' Maximized alone leaves the cover unsized where no window manager answers (X).
+        Me.Bounds = Screen.PrimaryScreen.Bounds
 
-        Me.BackgroundImage = Bitmap.FromFile(WallFile)
+        Me.BackgroundImage = Bitmap.FromFile(WallFile.Replace("\", IO.Path.DirectorySeparatorChar))
         If clipflg Then
             If Clipboard.ContainsImage Then
                 Dim cimg As Image = Clipboard.GetImage

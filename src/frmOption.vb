@@ -47,7 +47,7 @@ Public Class frmOption
                     PictureBox1.Image = My.Resources.PanicHoger
                 Else
                     lstimg = MyDir & "Icon\" & My.Settings.svMascotFile
-                    PictureBox1.Image = Image.FromFile(lstimg)
+                    PictureBox1.Image = Image.FromFile(lstimg.Replace("\", IO.Path.DirectorySeparatorChar))
                 End If
                 IconSearch.Enabled = True
             Case 6 ' 時計 ------------------------------------
@@ -298,7 +298,7 @@ Public Class frmOption
         End While
 
         WallList.Items.Add(MyDir & "Wall\Wall" & i & ".png")
-        img.Save(MyDir & "Wall\Wall" & i & ".png", System.Drawing.Imaging.ImageFormat.Png)
+        img.Save((MyDir & "Wall\Wall" & i & ".png").Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
         System.Windows.Forms.Clipboard.Clear()
     End Sub
 
@@ -371,7 +371,7 @@ Public Class frmOption
 
             ' dirSt has no trailing separator, matching GetDirectoryName. Only files inside Wall
             ' are deleted from disk; others are only taken off the list.
-            If dirSt.Equals(IO.Path.GetDirectoryName(fiSt)) Then
+            If dirSt.Replace("\", IO.Path.DirectorySeparatorChar).Equals(IO.Path.GetDirectoryName(fiSt.Replace("\", IO.Path.DirectorySeparatorChar))) Then
                 If MsgBox(msg, MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
                     System.Windows.Forms.Application.DoEvents()
                     File.Delete(fiSt)
@@ -465,7 +465,7 @@ Public Class frmOption
 
 
             .PictureBox1.Image = Nothing
-            .PictureBox1.Image = Image.FromFile(WallList.Items(WallList.SelectedIndex))
+            .PictureBox1.Image = Image.FromFile(WallList.Items(WallList.SelectedIndex).Replace("\", IO.Path.DirectorySeparatorChar))
             .TopMost = True
 
         End With
@@ -507,7 +507,7 @@ endflg:
             PictureBox1.Image = My.Resources.PanicHoger
         Else
             lstimg = MyDir & "Icon\" & MascotFile.SelectedItem
-            PictureBox1.Image = Image.FromFile(lstimg)
+            PictureBox1.Image = Image.FromFile(lstimg.Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
     End Sub

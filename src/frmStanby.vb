@@ -323,7 +323,7 @@ Public Class frmStanby
                 If My.MySettings.Default.svMascotFile.Equals("PanicHoger") Then
                     Me.BackgroundImage = My.Resources.PanicHoger
                 Else
-                    Me.BackgroundImage = Image.FromFile(MyDir + "ICON\" + My.MySettings.Default.svMascotFile)
+                    Me.BackgroundImage = Image.FromFile((MyDir + "Icon\" + My.MySettings.Default.svMascotFile).Replace("\", IO.Path.DirectorySeparatorChar))
                 End If
                 ' The form is sized to the image so the hit test in mascot mode matches the
                 ' picture.

@@ -1,0 +1,107 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+Imports Microsoft.Win32
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helper: runs the program's forms on one UI thread, as the program does, answers its
+''' message boxes with their first button and its licence dialog with the queued keys, then 'trial'.
+''' </summary>
+Friend Module Ui
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private uiThread As Thread
+    ''' <summary>The texts of the message boxes the program showed.</summary>
+    Friend ReadOnly Said As New List(Of String)
+    ''' <summary>Keys to type into the licence dialog before 'trial'.</summary>
+    Friend ReadOnly Keys As New Queue(Of String)
+    Friend DataDir As String
+
+    Friend ReadOnly Property Forms As PanicHoger.My.MyProject.MyForms
+        Get
+            Return PanicHoger.My.MyProject.Forms
+        End Get
+    End Property
+
+    Friend Sub Run(ByVal body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(AddressOf Loop_) With {.IsBackground = True}
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End If
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEvent(False)
+        work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     done.Set()
+                 End Sub)
+        done.WaitOne()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+    End Sub
+
+    Private Sub Loop_()
+        Dim answer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler answer.Tick, AddressOf Answer_
+        answer.Start()
+        ' The program keeps its files in a folder of its own for the tests (initRt: MyDir).
+        DataDir = IO.Path.Combine(IO.Path.GetTempPath(), "PanicHogerTests" & Process.GetCurrentProcess().Id) & "/"
+        IO.Directory.CreateDirectory(DataDir & "Wall")
+        IO.Directory.CreateDirectory(DataDir & "Icon")
+        PanicHoger.mdINI.MyDir = DataDir
+        For Each a As Action In work.GetConsumingEnumerable()
+            a()
+        Next
+    End Sub
+
+    Private Sub Answer_(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+                Said.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
+                Click(CType(f.GetType().GetField("buttons", flags).GetValue(f), Button())(0))
+            ElseIf TypeOf f Is PanicHoger.frmStart AndAlso f.Visible Then
+                Control(Of TextBox)(f, "TextBox2").Text = If(Keys.Count > 0, Keys.Dequeue(), "trial")
+                Click(Control(Of Button)(f, "ADV"))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Clicks after this tick, so that a dialog the click opens is answered too.</summary>
+    Private Sub Click(ByVal target As Button)
+        target.BeginInvoke(New Action(AddressOf target.PerformClick))
+    End Sub
+
+    ''' <summary>A form's control, Friend or Private.</summary>
+    Friend Function Control(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Lets the UI thread handle its messages and timers for a while.</summary>
+    Friend Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Now < until
+    End Sub
+
+    ''' <summary>Real X input (keys, pointer, buttons) through xdotool, then its handling.</summary>
+    Friend Sub Xdo(ByVal args As String)
+        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        Pump(150)
+    End Sub
+
+    ''' <summary>The program's start (My.Forms' frmStanby), answered 'trial' as every run is.</summary>
+    Friend Function StartProgram() As PanicHoger.frmStanby
+        Registry.CurrentUser.CreateSubKey("Software\Telrifen\PanicHoger").DeleteValue("LicenseID", False)
+        Dim panel As PanicHoger.frmStanby = Forms.frmStanby
+        If Not panel.Visible Then panel.Show()
+        Pump(200)
+        Return panel
+    End Function
+End Module
