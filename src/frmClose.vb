@@ -23,6 +23,7 @@ Public Class frmClose
             Call frmStart.ShowDialog()
         End If
         Dim FillWin As New EnumerateWindowsCallback(AddressOf EnumerateWindows) 'CallBack 
+        sw = 0 '除外リストを読み直す
         EnumWindows(FillWin, 0)
         ' This must follow EnumWindows, because WindowClose reads the filled list.
         If Me.Tag = 2 Then

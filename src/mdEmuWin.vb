@@ -8,7 +8,7 @@ Module mdEmuWin
 
     Public Delegate Function EnumerateWindowsCallback(ByVal hWnd As IntPtr, ByVal lParam As Integer) As Integer
     Private JogaiName() As String
-    Private sw As Byte
+    Friend sw As Byte
     Private jcut As Integer
     Private Const PROCESS_VM_READ As Long = 16
     Private Const GW_OWNER = 4
@@ -31,10 +31,10 @@ Module mdEmuWin
         Dim subItems() As String
         ' Pumps messages once per window so the UI keeps responding during enumeration.
         Application.DoEvents()
-        ' The exclusion list is read from the INI only once. Because sw stays 1, later INI edits
-        ' are ignored until restart. CUT must convert with CInt, or this throws.
+        ' The exclusion list is read from the INI once per enumeration (frmClose_Load resets sw).
+        ' A missing CUT counts as no entries.
         If sw = 0 Then
-            jcut = CInt(GetINI("JOGAI", "CUT"))
+            jcut = Val(GetINI("JOGAI", "CUT"))
             ReDim JogaiName(0 To jcut + 1)
             If jcut > 0 Then
                 For i = 0 To jcut - 1
@@ -68,7 +68,7 @@ Module mdEmuWin
                     fileInfo = New System.IO.FileInfo(process.MainModule.FileName)
                     ' アプリケーションにより関連付けられたアイコンの取得
                     fileIcon = System.Drawing.SystemIcons.WinLogo
-                    subItems = New String() {process.MainWindowTitle, hWnd, process.Id}
+                    subItems = New String() {stringBuilder.ToString, hWnd, process.Id}
                     item = New System.Windows.Forms.ListViewItem(subItems, 1)
                     If Not .ImageList2.Images.ContainsKey(fileInfo.Extension) Then
                         fileIcon = System.Drawing.Icon.ExtractAssociatedIcon(fileInfo.FullName)

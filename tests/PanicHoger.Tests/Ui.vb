@@ -96,8 +96,33 @@ Friend Module Ui
         Pump(150)
     End Sub
 
+    ''' <summary>Another X program's window (xclock), mapped, with the given title.</summary>
+    Friend Function OtherWindow(ByVal title As String) As Process
+        Dim clock As Process = Process.Start("xclock", "-title """ & title & """ -geometry 80x80+600+400")
+        Xdo("search --sync --onlyvisible --name """ & title & """")
+        Return clock
+    End Function
+
+    Friend Function Shown(ByVal title As String) As Boolean
+        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & title & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        search.StandardOutput.ReadToEnd()
+        search.WaitForExit()
+        Return search.ExitCode = 0
+    End Function
+
+    ''' <summary>The pointer at the top edge, where the standby panel fires the panic.</summary>
+    Friend Sub Panic(ByVal type As Byte)
+        PanicHoger.mdPanic.PanicType = type
+        Forms.frmStanby.Tag = 0
+        Cursor.Position = New Point(300, 0)
+        Pump(500)
+        Cursor.Position = New Point(300, 300)
+        Pump(300)
+    End Sub
+
     ''' <summary>The program's start (My.Forms' frmStanby), answered 'trial' as every run is.</summary>
     Friend Function StartProgram() As PanicHoger.frmStanby
+        If Not Forms.frmStanby.Visible Then PanicHoger.My.MySettings.Default.Reset()
         Registry.CurrentUser.CreateSubKey("Software\Telrifen\PanicHoger").DeleteValue("LicenseID", False)
         Dim panel As PanicHoger.frmStanby = Forms.frmStanby
         If Not panel.Visible Then panel.Show()
