@@ -1,0 +1,37 @@
+Imports System.IO
+
+Public Class StandbyTests
+    <Fact>
+    Public Sub ShiftDragMovesThePanelAndKeepsItsPlace()
+        Ui.Run(Sub()
+                   Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
+                   Dim before As Point = panel.Location
+                   ' One xdotool run: the move loop holds the UI thread while the button is down.
+                   Process.Start("xdotool", String.Format("mousemove {0} {1} keydown shift sleep 0.2 mousedown 1 sleep 0.2 mousemove {2} {3} sleep 0.2 mousemove {4} {5} sleep 0.3 mouseup 1 keyup shift", before.X + 20, before.Y + 10, before.X + 30, before.Y + 20, before.X + 230, before.Y + 170))
+                   Ui.Pump(2000)
+                   Assert.Equal(New Point(before.X + 200, before.Y + 150), panel.Location)
+                   Assert.Equal(panel.Location, PanicHoger.My.MySettings.Default.svStanbyPos)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitEmptiesTrashAndClearsRecentDocuments()
+        Ui.Run(Sub()
+                   Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
+                   Dim share As String = Ui.DataDir & "share"
+                   Environment.SetEnvironmentVariable("XDG_DATA_HOME", share)
+                   Directory.CreateDirectory(share & "/Trash/files/folder")
+                   Directory.CreateDirectory(share & "/Trash/info")
+                   File.WriteAllText(share & "/Trash/files/folder/a.txt", "a")
+                   File.WriteAllText(share & "/Trash/info/folder.trashinfo", "[Trash Info]")
+                   File.WriteAllText(share & "/recently-used.xbel", "<xbel/>")
+                   panel.menuRecycled.Checked = True
+                   panel.menuRecentDel.Checked = True
+                   panel.Close()
+                   Ui.Pump(200)
+                   Assert.Empty(Directory.GetFileSystemEntries(share & "/Trash/files"))
+                   Assert.Empty(Directory.GetFileSystemEntries(share & "/Trash/info"))
+                   Assert.False(File.Exists(share & "/recently-used.xbel"))
+               End Sub)
+    End Sub
+End Class
