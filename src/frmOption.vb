@@ -3,10 +3,10 @@ Public Class frmOption
 
     ''' <summary>
     ''' Read once when the form is created, so a bitmap copied while the dialog is open is not seen.
-    ''' img is Nothing when the clipboard holds no bitmap.
+    ''' img is Nothing when the clipboard holds no bitmap (Mono gives no data object for an empty one).
     ''' </summary>
     Private ClipDat As IDataObject = Clipboard.GetDataObject
-    Private img As Image = ClipDat.GetData(DataFormats.Bitmap)
+    Private img As Image = ClipDat?.GetData(DataFormats.Bitmap)
 
 
 #Region " パニック時 "

@@ -10,6 +10,8 @@ Module mdINI
     Public MyDir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\PanicHoger\"
 
     Public Sub SetINI(ByVal AppName As String, ByVal KeyName As String, ByVal Value As String)
+        ' Mono writes, then fails to hand back a Nothing key or value: the write stands.
+        On Error Resume Next
         Dim IniFileName As String = MyDir & iniFilePath
         Dim ret As Integer
         ret = WritePrivateProfileString(AppName, KeyName, Value, IniFileName)

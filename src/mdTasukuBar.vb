@@ -5,6 +5,8 @@ Module mdTasukuBar
     Private Const SW_MINIMIZE As Integer = 6
     Private Const SW_RESTORE As Integer = 9
     Public Sub TasukuBar(ByVal rsw As Integer)
+        ' Mono fails to hand back the Nothing window names after the calls.
+        On Error Resume Next
         Dim h As Integer = FindWindow("Shell_TrayWnd", Nothing)
         Dim h2 As Integer = FindWindowEx(h, 0, "ReBarWindow32", Nothing)
         ShowWindow(h2, rsw)
