@@ -1,6 +1,6 @@
 Public Class CoverTests
     ''' <summary>Two wallpapers of the test's own in the INI list, read by initRt.</summary>
-    Private Shared Function TwoWallpapers() As String()
+    Friend Shared Function TwoWallpapers() As String()
         Dim files As String() = {Ui.DataDir & "Wall/red.png", Ui.DataDir & "Wall/green.png"}
         Dim colors As Color() = {Color.Red, Color.Green}
         For i As Integer = 0 To 1
@@ -17,7 +17,7 @@ Public Class CoverTests
         Return files
     End Function
 
-    Private Shared Function Shade(ByVal cover As PanicHoger.frmMain) As Color
+    Friend Shared Function Shade(ByVal cover As PanicHoger.frmMain) As Color
         Return CType(cover.BackgroundImage, Bitmap).GetPixel(1, 1)
     End Function
 
