@@ -219,6 +219,7 @@ Public Class frmOption
         ' The " *** " prefix marks this summary text; KeyDown checks it so the summary is never
         ' added as an entry.
         JogaiList.SelectedText = " *** " & JogaiList.Items.Count & "件除外 ***"
+        JogaiList.Tag = -1 '新規追加
 
         AppKidou.Enabled = False
         ' A path of 8 characters or fewer counts as no application; "C:\a.exe" (8 characters)

@@ -6,7 +6,7 @@ Public Class LicenceTests
                    PanicHoger.mdSerial.touroku = False
                    PanicHoger.mdPanic.PanicType = 0
                    Ui.Said.Clear()
-                   Ui.Keys.Enqueue("1234-5678-9ABC-DEF0")
+                   Ui.LicenceKeys.Enqueue("1234-5678-9ABC-DEF0")
                    Ui.Forms.frmClose.Show()
                    Ui.Forms.frmClose.Close()
                    Assert.Equal({"ライセンスキーが一致しません。", "試用を開始します。"}, Ui.Said.ToArray())

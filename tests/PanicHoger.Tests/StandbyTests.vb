@@ -34,4 +34,51 @@ Public Class StandbyTests
                    Assert.False(File.Exists(share & "/recently-used.xbel"))
                End Sub)
     End Sub
+
+    ''' <summary>The pointer over the panel's picture or clock fires the panic (type 0: the cover).</summary>
+    Private Shared Sub PointAtAndExpectCover(ByVal target As Control)
+        Cursor.Position = target.PointToScreen(New Point(target.Width \ 2, target.Height \ 2))
+        Ui.Pump(500)
+        Assert.True(Ui.Forms.frmMain.Visible)
+        Cursor.Position = New Point(500, 400)
+        Ui.Forms.frmMain.Close()
+        PanicHoger.My.MySettings.Default.svPanicPos = 0
+        Ui.Forms.frmStanby.initRt()
+    End Sub
+
+    <Fact>
+    Public Sub MascotModeShowsTheIconFolderPictureAndFiresUnderThePointer()
+        Ui.Run(Sub()
+                   Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
+                   Using b As New Bitmap(50, 40)
+                       b.Save(Ui.DataDir & "Icon/mascot.png", Imaging.ImageFormat.Png)
+                   End Using
+                   PanicHoger.My.MySettings.Default.svMascotFile = "mascot.png"
+                   PanicHoger.My.MySettings.Default.svPanicPos = 5
+                   panel.initRt()
+                   Ui.Pump(200)
+                   Assert.Equal(New Size(50, 40), panel.Size)
+                   Assert.Equal(50, panel.BackgroundImage.Width)
+                   PanicHoger.mdPanic.PanicType = 0
+                   PointAtAndExpectCover(panel)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClockModeShowsTheTimeInTheSetFontAndColourAndFiresUnderThePointer()
+        Ui.Run(Sub()
+                   Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
+                   PanicHoger.My.MySettings.Default.svClokColor = Color.Red
+                   PanicHoger.My.MySettings.Default.svClokFont = New Font(FontFamily.GenericSansSerif, 20)
+                   PanicHoger.My.MySettings.Default.svPanicPos = 6
+                   panel.initRt()
+                   Ui.Pump(300)
+                   Assert.True(panel.Label1.Visible)
+                   Assert.Equal(Color.Red, panel.Label1.ForeColor)
+                   Assert.Equal(20, panel.Label1.Font.Size)
+                   Assert.Matches("^\d\d:\d\d:\d\d$", panel.Label1.Text)
+                   PanicHoger.mdPanic.PanicType = 0
+                   PointAtAndExpectCover(panel.Label1)
+               End Sub)
+    End Sub
 End Class

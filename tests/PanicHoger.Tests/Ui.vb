@@ -15,7 +15,7 @@ Friend Module Ui
     ''' <summary>The texts of the message boxes the program showed.</summary>
     Friend ReadOnly Said As New List(Of String)
     ''' <summary>Keys to type into the licence dialog before 'trial'.</summary>
-    Friend ReadOnly Keys As New Queue(Of String)
+    Friend ReadOnly LicenceKeys As New Queue(Of String)
     Friend DataDir As String
 
     Friend ReadOnly Property Forms As PanicHoger.My.MyProject.MyForms
@@ -65,7 +65,7 @@ Friend Module Ui
                 Said.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
                 Click(CType(f.GetType().GetField("buttons", flags).GetValue(f), Button())(0))
             ElseIf TypeOf f Is PanicHoger.frmStart AndAlso f.Visible Then
-                Control(Of TextBox)(f, "TextBox2").Text = If(Keys.Count > 0, Keys.Dequeue(), "trial")
+                Control(Of TextBox)(f, "TextBox2").Text = If(LicenceKeys.Count > 0, LicenceKeys.Dequeue(), "trial")
                 Click(Control(Of Button)(f, "ADV"))
             End If
         Next
@@ -80,6 +80,12 @@ Friend Module Ui
     Friend Function Control(Of T)(ByVal owner As Object, ByVal name As String) As T
         Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
     End Function
+
+    ''' <summary>Raises a control's event the way WinForms does (OnKeyDown, OnDragDrop, ...).</summary>
+    Friend Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+        Pump(100)
+    End Sub
 
     ''' <summary>Lets the UI thread handle its messages and timers for a while.</summary>
     Friend Sub Pump(ByVal milliseconds As Integer)
@@ -121,8 +127,11 @@ Friend Module Ui
     End Sub
 
     ''' <summary>The program's start (My.Forms' frmStanby), answered 'trial' as every run is.</summary>
-    Friend Function StartProgram() As PanicHoger.frmStanby
-        If Not Forms.frmStanby.Visible Then PanicHoger.My.MySettings.Default.Reset()
+    Friend Function StartProgram(Optional ByVal settings As Action = Nothing) As PanicHoger.frmStanby
+        If Not Forms.frmStanby.Visible Then
+            PanicHoger.My.MySettings.Default.Reset()
+            If settings IsNot Nothing Then settings()
+        End If
         Registry.CurrentUser.CreateSubKey("Software\Telrifen\PanicHoger").DeleteValue("LicenseID", False)
         Dim panel As PanicHoger.frmStanby = Forms.frmStanby
         If Not panel.Visible Then panel.Show()
