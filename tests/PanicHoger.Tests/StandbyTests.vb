@@ -81,4 +81,38 @@ Public Class StandbyTests
                    PointAtAndExpectCover(panel.Label1)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TrayIconClickCyclesThePanicTypeAndItsMenuOpensTheOptions()
+        Ui.Run(Sub()
+                   Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
+                   Dim click As Reflection.MethodInfo = panel.GetType().GetMethod("NotifyIcon1_MouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   Dim left As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
+                   For Each expected As Byte In {1, 2, 0}
+                       click.Invoke(panel, {panel.NotifyIcon1, left})
+                       Assert.Equal(expected, PanicHoger.mdPanic.PanicType)
+                   Next
+                   Assert.True(panel.menuSelect0.Checked)
+                   PanicHoger.My.MySettings.Default.svClikIconChenge = False
+                   click.Invoke(panel, {panel.NotifyIcon1, left})
+                   Assert.Equal(0, CInt(PanicHoger.mdPanic.PanicType))
+                   PanicHoger.My.MySettings.Default.svClikIconChenge = True
+                   panel.memuOption.PerformClick()
+                   Ui.Pump(200)
+                   Assert.True(Ui.Forms.frmOption.Visible)
+                   Ui.Forms.frmOption.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartWithTheCover()
+        Ui.Run(Sub()
+                   Ui.Forms.frmStanby.Close()
+                   Ui.Pump(200)
+                   Ui.StartProgram(Sub() PanicHoger.My.MySettings.Default.svWallStartFlg = True)
+                   Assert.True(Ui.Forms.frmMain.Visible)
+                   Ui.Forms.frmMain.Close()
+                   PanicHoger.My.MySettings.Default.svWallStartFlg = False
+               End Sub)
+    End Sub
 End Class
