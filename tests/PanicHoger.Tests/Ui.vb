@@ -119,6 +119,7 @@ Friend Module Ui
     ''' <summary>The pointer at the top edge, where the standby panel fires the panic.</summary>
     Friend Sub Panic(ByVal type As Byte)
         PanicHoger.mdPanic.PanicType = type
+        PanicHoger.mdPanic.PanicPos = 0
         Forms.frmStanby.Tag = 0
         Cursor.Position = New Point(300, 0)
         Pump(500)
@@ -126,16 +127,26 @@ Friend Module Ui
         Pump(300)
     End Sub
 
-    ''' <summary>The program's start (My.Forms' frmStanby), answered 'trial' as every run is.</summary>
+    ''' <summary>
+    ''' The program's start (My.Forms' frmStanby), answered 'trial' as every run is, from default
+    ''' settings and an empty INI; a panel already shown is kept and re-reads them (initRt).
+    ''' </summary>
     Friend Function StartProgram(Optional ByVal settings As Action = Nothing) As PanicHoger.frmStanby
-        If Not Forms.frmStanby.Visible Then
-            PanicHoger.My.MySettings.Default.Reset()
-            If settings IsNot Nothing Then settings()
-        End If
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not TypeOf f Is PanicHoger.frmStanby Then f.Close()
+        Next
+        Pump(100)
+        PanicHoger.My.MySettings.Default.Reset()
+        If settings IsNot Nothing Then settings()
+        IO.File.Delete(DataDir & PanicHoger.mdINI.iniFilePath)
         Registry.CurrentUser.CreateSubKey("Software\Telrifen\PanicHoger").DeleteValue("LicenseID", False)
+        PanicHoger.mdPanic.minicon = False
         Dim panel As PanicHoger.frmStanby = Forms.frmStanby
-        If Not panel.Visible Then panel.Show()
+        If panel.Visible Then panel.initRt() Else panel.Show()
         Pump(200)
+        ' Mono keeps Shift down until one of its windows sees it released.
+        Dim centre As Point = panel.PointToScreen(New Point(panel.Width \ 2, panel.Height \ 2))
+        Xdo(String.Format("mousemove {0} {1} keydown shift keyup shift", centre.X, centre.Y))
         Return panel
     End Function
 End Module
