@@ -604,6 +604,8 @@ endflg:
     Private Sub IconSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IconSearch.Click
         ' Moves the standby window to (10,10) so a lost icon or clock comes back into view.
         My.Settings.svStanbyPos = New Point(10, 10)
+        ' Mono's binding does not move the panel when the setting changes.
+        frmStanby.Location = My.Settings.svStanbyPos
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

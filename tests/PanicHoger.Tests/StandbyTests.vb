@@ -11,6 +11,14 @@ Public Class StandbyTests
                    Ui.Pump(2000)
                    Assert.Equal(New Point(before.X + 200, before.Y + 150), panel.Location)
                    Assert.Equal(panel.Location, PanicHoger.My.MySettings.Default.svStanbyPos)
+                   ' アイコン・時計探して
+                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(0)
+                   Ui.Control(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 6
+                   dialog.TabControl1.SelectedIndex = 2
+                   Ui.Pump(200)
+                   WallpaperTests.Press(dialog, "IconSearch")
+                   Assert.Equal(New Point(10, 10), panel.Location)
+                   WallpaperTests.Press(dialog, "CAN")
                End Sub)
     End Sub
 
@@ -97,6 +105,7 @@ Public Class StandbyTests
                    click.Invoke(panel, {panel.NotifyIcon1, left})
                    Assert.Equal(0, CInt(PanicHoger.mdPanic.PanicType))
                    PanicHoger.My.MySettings.Default.svClikIconChenge = True
+                   panel.menuHelp.PerformClick() ' no help viewer here: the call must not fail
                    panel.memuOption.PerformClick()
                    Ui.Pump(200)
                    Assert.True(Ui.Forms.frmOption.Visible)
