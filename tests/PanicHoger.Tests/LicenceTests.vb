@@ -30,7 +30,9 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub ExpiredTrialEndsTheProgram()
-        ' A test's own call dates the trial back 31 days; the program runs as its own process.
+        ' A test's own call dates the trial back 31 days, and puts the date back after; the
+        ' program runs as its own process.
+        Dim trialStart As String = PanicHoger.mdSerial.GetReg("LicenseID")
         PanicHoger.mdSerial.SetReg("LicenseID", PanicHoger.mdSerial.EncryptString(Now.AddDays(-31).ToShortDateString, "ありがとう"))
         Dim program As Process = Process.Start(New ProcessStartInfo("mono", "PanicHoger.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
         Try
@@ -43,6 +45,7 @@ Public Class LicenceTests
             Assert.True(program.HasExited)
         Finally
             If Not program.HasExited Then program.Kill()
+            PanicHoger.mdSerial.SetReg("LicenseID", If(trialStart, PanicHoger.mdSerial.EncryptString(Now.ToShortDateString, "ありがとう")))
         End Try
     End Sub
 

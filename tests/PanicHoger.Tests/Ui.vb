@@ -1,7 +1,6 @@
 Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Threading
-Imports Microsoft.Win32
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -139,7 +138,6 @@ Friend Module Ui
         PanicHoger.My.MySettings.Default.Reset()
         If settings IsNot Nothing Then settings()
         IO.File.Delete(DataDir & PanicHoger.mdINI.iniFilePath)
-        Registry.CurrentUser.CreateSubKey("Software\Telrifen\PanicHoger").DeleteValue("LicenseID", False)
         PanicHoger.mdPanic.minicon = False
         Dim panel As PanicHoger.frmStanby = Forms.frmStanby
         If panel.Visible Then panel.initRt() Else panel.Show()
