@@ -39,8 +39,8 @@ Public Class LicenceTests
             ' The dialog opens at the screen's centre with 登録 focused: Tab to the key box.
             For i As Integer = 1 To 3
                 If program.WaitForExit(6000) Then Exit For
-                Run("xdotool", "mousemove 512 384 key Tab type trial")
-                Run("xdotool", "key Return sleep 0.3 key Return sleep 1 key Return")
+                Ui.XdoTool("mousemove 512 384 key Tab type trial")
+                Ui.XdoTool("key Return sleep 0.3 key Return sleep 1 key Return")
             Next
             Assert.True(program.HasExited)
         Finally
@@ -48,11 +48,4 @@ Public Class LicenceTests
             PanicHoger.mdSerial.SetReg("LicenseID", If(trialStart, PanicHoger.mdSerial.EncryptString(Now.ToShortDateString, "ありがとう")))
         End Try
     End Sub
-
-    Private Function Run(ByVal file As String, ByVal args As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim output As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output
-    End Function
 End Class

@@ -1,10 +1,6 @@
 Imports System.IO
 
 Public Class OptionsTests
-    Private Shared Function Ctl(Of T)(ByVal dialog As Form, ByVal name As String) As T
-        Return Ui.Control(Of T)(dialog, name)
-    End Function
-
     ''' <summary>A user's typing into the box, then Enter.</summary>
     Private Shared Sub Enter(ByVal box As Control, ByVal text As String)
         Dim p As Point = box.PointToScreen(New Point(10, box.Height \ 2))
@@ -16,14 +12,14 @@ Public Class OptionsTests
     Public Sub EmptyMascotNameIsRefused()
         Ui.Run(Sub()
                    Ui.StartProgram()
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(0)
-                   Ctl(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 5
-                   Ctl(Of ComboBox)(dialog, "MascotFile").Text = ""
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(0)
+                   Ui.Control(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 5
+                   Ui.Control(Of ComboBox)(dialog, "MascotFile").Text = ""
                    Ui.Said.Clear()
-                   WallpaperTests.Press(dialog, "ADV")
+                   Ui.Press(dialog, "ADV")
                    Assert.Equal({"画像ファイルを指定して下さい。"}, Ui.Said.ToArray())
                    Assert.True(dialog.Visible)
-                   WallpaperTests.Press(dialog, "CAN")
+                   Ui.Press(dialog, "CAN")
                End Sub)
     End Sub
 
@@ -35,9 +31,9 @@ Public Class OptionsTests
                    Using b As New Bitmap(30, 20)
                        b.Save(source, Imaging.ImageFormat.Png)
                    End Using
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(0)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(0)
                    ' The exclusion list: type + Enter adds, a selected entry is replaced.
-                   Dim jogai As ComboBox = Ctl(Of ComboBox)(dialog, "JogaiList")
+                   Dim jogai As ComboBox = Ui.Control(Of ComboBox)(dialog, "JogaiList")
                    Dim before As Integer = jogai.Items.Count
                    Enter(jogai, "Alpha")
                    Enter(jogai, "Beta")
@@ -45,11 +41,11 @@ Public Class OptionsTests
                    Enter(jogai, "Gamma")
                    Assert.Equal({"Gamma", "Beta"}, jogai.Items.Cast(Of String).Skip(before).ToArray())
                    ' The mascot: a dropped file, copied into Icon on OK.
-                   Ctl(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 5
+                   Ui.Control(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 5
                    Dim drop As New DataObject(DataFormats.FileDrop, New String() {source})
-                   Ui.Raise(Ctl(Of ComboBox)(dialog, "MascotFile"), "OnDragDrop", New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-                   Ctl(Of RadioButton)(dialog, "PanicType1").Checked = True
-                   WallpaperTests.Press(dialog, "ADV")
+                   Ui.Raise(Ui.Control(Of ComboBox)(dialog, "MascotFile"), "OnDragDrop", New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                   Ui.Control(Of RadioButton)(dialog, "PanicType1").Checked = True
+                   Ui.Press(dialog, "ADV")
                    Assert.True(File.Exists(Ui.DataDir & "Icon/dropped.png"))
                    Assert.Equal("Beta", PanicHoger.mdINI.GetINI("Jogai", "J" & (before + 1)))
                    Assert.Equal(CStr(before + 2), PanicHoger.mdINI.GetINI("JOGAI", "CUT"))
@@ -67,10 +63,10 @@ Public Class OptionsTests
     Public Sub CancelDiscardsTheEdits()
         Ui.Run(Sub()
                    Ui.StartProgram()
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(2)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(2)
                    Dim toukaBefore As Boolean = PanicHoger.My.MySettings.Default.svToukaFlg
                    PanicHoger.My.MySettings.Default.svToukaFlg = Not toukaBefore
-                   WallpaperTests.Press(dialog, "CAN")
+                   Ui.Press(dialog, "CAN")
                    Assert.Equal(toukaBefore, PanicHoger.My.MySettings.Default.svToukaFlg)
                End Sub)
     End Sub
@@ -79,13 +75,13 @@ Public Class OptionsTests
     Public Sub ApplicationToOpenNeedsMoreThanEightCharacters()
         Ui.Run(Sub()
                    Ui.StartProgram()
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(0)
-                   Dim name As TextBox = Ctl(Of TextBox)(dialog, "OpenAppName")
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(0)
+                   Dim name As TextBox = Ui.Control(Of TextBox)(dialog, "OpenAppName")
                    name.Text = "C:\a.exe"
-                   Assert.False(Ctl(Of CheckBox)(dialog, "AppKidou").Enabled)
+                   Assert.False(Ui.Control(Of CheckBox)(dialog, "AppKidou").Enabled)
                    name.Text = "C:\ab.exe"
-                   Assert.True(Ctl(Of CheckBox)(dialog, "AppKidou").Enabled)
-                   WallpaperTests.Press(dialog, "CAN")
+                   Assert.True(Ui.Control(Of CheckBox)(dialog, "AppKidou").Enabled)
+                   Ui.Press(dialog, "CAN")
                End Sub)
     End Sub
 
@@ -93,7 +89,7 @@ Public Class OptionsTests
     Public Sub PasswordIsSetChangedAndClearedOnlyWithMatchingBoxes()
         Ui.Run(Sub()
                    Ui.StartProgram()
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(3)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(3)
                    dialog.PassSetFlg.Checked = True
                    dialog.newPassWord.Text = "secret"
                    dialog.chkPassWord.Text = "other"
@@ -104,7 +100,7 @@ Public Class OptionsTests
                    dialog.Button2.PerformClick()
                    Ui.Pump(200)
                    Assert.Equal("secret", PanicHoger.mdSerial.DecryptString(PanicHoger.My.MySettings.Default.svPassWord, "panic"))
-                   dialog = WallpaperTests.Options(3)
+                   dialog = Ui.Options(3)
                    dialog.OldPassWord.Text = "wrong"
                    Ui.Said.Clear()
                    dialog.Button2.PerformClick()
@@ -123,13 +119,13 @@ Public Class OptionsTests
     Public Sub VersionTabShowsTheProductAndOpensTheLicenceDialog()
         Ui.Run(Sub()
                    Ui.StartProgram()
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(4)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(4)
                    Assert.Contains("PanicHoger", dialog.LabelProductName.Text)
                    Assert.StartsWith("バージョン", dialog.LabelVersion.Text)
                    Ui.Said.Clear()
                    dialog.LicenseSaveBT.PerformClick()
                    Assert.Contains("試用を開始します。", Ui.Said)
-                   WallpaperTests.Press(dialog, "CAN")
+                   Ui.Press(dialog, "CAN")
                End Sub)
     End Sub
 End Class

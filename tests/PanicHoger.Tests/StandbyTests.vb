@@ -12,13 +12,13 @@ Public Class StandbyTests
                    Assert.Equal(New Point(before.X + 200, before.Y + 150), panel.Location)
                    Assert.Equal(panel.Location, PanicHoger.My.MySettings.Default.svStanbyPos)
                    ' アイコン・時計探して
-                   Dim dialog As PanicHoger.frmOption = WallpaperTests.Options(0)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(0)
                    Ui.Control(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 6
                    dialog.TabControl1.SelectedIndex = 2
                    Ui.Pump(200)
-                   WallpaperTests.Press(dialog, "IconSearch")
+                   Ui.Press(dialog, "IconSearch")
                    Assert.Equal(New Point(10, 10), panel.Location)
-                   WallpaperTests.Press(dialog, "CAN")
+                   Ui.Press(dialog, "CAN")
                End Sub)
     End Sub
 

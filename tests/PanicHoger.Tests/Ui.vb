@@ -95,9 +95,17 @@ Friend Module Ui
         Loop While Now < until
     End Sub
 
+    ''' <summary>Runs xdotool and gives its exit code (its output is not wanted).</summary>
+    Friend Function XdoTool(ByVal args As String) As Integer
+        Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return p.ExitCode
+    End Function
+
     ''' <summary>Real X input (keys, pointer, buttons) through xdotool, then its handling.</summary>
     Friend Sub Xdo(ByVal args As String)
-        Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        XdoTool(args)
         Pump(150)
     End Sub
 
@@ -109,11 +117,23 @@ Friend Module Ui
     End Function
 
     Friend Function Shown(ByVal title As String) As Boolean
-        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name """ & title & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        search.StandardOutput.ReadToEnd()
-        search.WaitForExit()
-        Return search.ExitCode = 0
+        Return XdoTool("search --onlyvisible --name """ & title & """") = 0
     End Function
+
+    ''' <summary>The options dialog (My.Forms' frmOption) shown on the given tab.</summary>
+    Friend Function Options(ByVal page As Integer) As PanicHoger.frmOption
+        Dim dialog As PanicHoger.frmOption = Forms.frmOption
+        dialog.Show()
+        dialog.TabControl1.SelectedIndex = page
+        Pump(200)
+        Return dialog
+    End Function
+
+    ''' <summary>Clicks a dialog's button, Friend or Private.</summary>
+    Friend Sub Press(ByVal dialog As Form, ByVal name As String)
+        Control(Of Button)(dialog, name).PerformClick()
+        Pump(200)
+    End Sub
 
     ''' <summary>The pointer at the top edge, where the standby panel fires the panic.</summary>
     Friend Sub Panic(ByVal type As Byte)

@@ -1,24 +1,11 @@
 Imports System.IO
 
 Public Class WallpaperTests
-    Friend Shared Function Options(ByVal page As Integer) As PanicHoger.frmOption
-        Dim dialog As PanicHoger.frmOption = Ui.Forms.frmOption
-        dialog.Show()
-        dialog.TabControl1.SelectedIndex = page
-        Ui.Pump(200)
-        Return dialog
-    End Function
-
     ''' <summary>A user's click on a wallpaper in the list (selects it and previews it).</summary>
     Private Shared Sub ClickItem(ByVal dialog As PanicHoger.frmOption, ByVal index As Integer)
         Dim r As Rectangle = dialog.WallList.GetItemRectangle(index)
         Dim p As Point = dialog.WallList.PointToScreen(New Point(r.X + 5, r.Y + r.Height \ 2))
         Ui.Xdo(String.Format("mousemove {0} {1} click 1", p.X, p.Y))
-    End Sub
-
-    Friend Shared Sub Press(ByVal dialog As Form, ByVal name As String)
-        Ui.Control(Of Button)(dialog, name).PerformClick()
-        Ui.Pump(200)
     End Sub
 
     <Fact>
@@ -76,21 +63,21 @@ Public Class WallpaperTests
                    File.Copy(files(0), outside, True)
                    PanicHoger.mdINI.SetINI("Wall", "LIST2", outside)
                    PanicHoger.mdINI.SetINI("Wall", "CUT", "3")
-                   Dim dialog As PanicHoger.frmOption = Options(1)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(1)
                    Assert.Equal(New Object() {files(0), files(1), outside}, dialog.WallList.Items.Cast(Of Object).ToArray())
                    ClickItem(dialog, 1)
-                   Press(dialog, "UpBT")
+                   Ui.Press(dialog, "UpBT")
                    Assert.Equal(New Object() {files(1), files(0), outside}, dialog.WallList.Items.Cast(Of Object).ToArray())
                    ' 削除: a file outside Wall is only unlisted, one inside Wall is deleted too.
                    ClickItem(dialog, 2)
-                   Press(dialog, "DelBT")
+                   Ui.Press(dialog, "DelBT")
                    Assert.True(File.Exists(outside))
                    ClickItem(dialog, 1)
-                   Press(dialog, "DelBT")
+                   Ui.Press(dialog, "DelBT")
                    Assert.False(File.Exists(files(0)))
                    ' The last entry stays.
                    ClickItem(dialog, 0)
-                   Press(dialog, "DelBT")
+                   Ui.Press(dialog, "DelBT")
                    Assert.Equal(New Object() {files(1)}, dialog.WallList.Items.Cast(Of Object).ToArray())
                    Assert.Equal("1", PanicHoger.mdINI.GetINI("WALL", "CUT"))
                    Assert.Equal(files(1), PanicHoger.mdINI.GetINI("WALL", "LIST0"))
@@ -105,10 +92,10 @@ Public Class WallpaperTests
                    ' Mono's clipboard hands over no picture: the test gives the dialog the one it would read.
                    Dim shot As New Bitmap(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
                    GetType(PanicHoger.frmOption).GetField("img", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Ui.Forms.frmOption, shot)
-                   Dim dialog As PanicHoger.frmOption = Options(1)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(1)
                    Dim saved As String = Ui.DataDir & "Wall/Wall0.png"
                    File.Delete(saved)
-                   Press(dialog, "imgSaveBT")
+                   Ui.Press(dialog, "imgSaveBT")
                    Assert.True(File.Exists(saved))
                    Assert.Contains(PanicHoger.mdINI.MyDir & "Wall\Wall0.png", dialog.WallList.Items.Cast(Of String))
                    dialog.Close()
@@ -121,7 +108,7 @@ Public Class WallpaperTests
                    Ui.StartProgram()
                    Dim files As String() = CoverTests.TwoWallpapers()
                    File.Delete(files(1))
-                   Dim dialog As PanicHoger.frmOption = Options(1)
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(1)
                    ClickItem(dialog, 0)
                    Assert.Equal(64, Ui.Forms.frmImgDsp.PictureBox1.Image.Width)
                    Ui.Said.Clear()
