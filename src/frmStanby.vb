@@ -255,6 +255,9 @@ Public Class frmStanby
         PanicPos = My.MySettings.Default.svPanicPos
         PanicType = My.MySettings.Default.svPanicType
         clipflg = My.MySettings.Default.svClipCheck
+        ' Mono saves a String setting still at its default as "" and reads "" back from then on;
+        ' set once before any save, svWallSelectType is written as "0".
+        My.MySettings.Default.svWallSelectType = My.MySettings.Default.svWallSelectType
         If My.MySettings.Default.svToukaFlg Then
             HoleType = 2
         Else

@@ -52,6 +52,8 @@ Friend Module Ui
         IO.Directory.CreateDirectory(DataDir & "Wall")
         IO.Directory.CreateDirectory(DataDir & "Icon")
         PanicHoger.mdINI.MyDir = DataDir
+        ' My.Settings' user.config too (Mono keeps it under XDG_DATA_HOME).
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", DataDir)
         For Each a As Action In work.GetConsumingEnumerable()
             a()
         Next
@@ -155,7 +157,11 @@ Friend Module Ui
             If Not TypeOf f Is PanicHoger.frmStanby Then f.Close()
         Next
         Pump(100)
-        PanicHoger.My.MySettings.Default.Reset()
+        ' A new user's settings: no user.config yet.
+        For Each config As String In IO.Directory.GetFiles(DataDir, "user.config", IO.SearchOption.AllDirectories)
+            IO.File.Delete(config)
+        Next
+        PanicHoger.My.MySettings.Default.Reload()
         If settings IsNot Nothing Then settings()
         IO.File.Delete(DataDir & PanicHoger.mdINI.iniFilePath)
         PanicHoger.mdPanic.minicon = False

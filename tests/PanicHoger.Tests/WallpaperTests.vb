@@ -22,18 +22,21 @@ Public Class WallpaperTests
     End Sub
 
     <Theory>
-    <InlineData("0", 0, 0)>
+    <InlineData("0", 1, 0)>
     <InlineData("1", 0, 1)>
     <InlineData("1", 1, 0)>
     Public Sub ClosingTheCoverPicksTheNextBySelectionMode(ByVal mode As String, ByVal shown As Byte, ByVal nextOne As Integer)
         Ui.Run(Sub()
                    Ui.StartProgram()
                    Dim files As String() = CoverTests.TwoWallpapers()
-                   PanicHoger.My.MySettings.Default.svWallSelectType = mode
+                   ' A save, as a new user's trial start does one; "0" is the default and is left to it.
+                   PanicHoger.My.MySettings.Default.Save()
+                   If mode <> "0" Then PanicHoger.My.MySettings.Default.svWallSelectType = mode
                    PanicHoger.mdPanic.WallCount = shown
                    Ui.Panic(0)
                    Assert.Equal(shown, PanicHoger.mdPanic.WallCount)
                    Ui.Forms.frmMain.Close()
+                   Assert.Equal(nextOne, CInt(PanicHoger.mdPanic.WallCount))
                    Assert.Equal(files(nextOne), PanicHoger.mdPanic.WallFile)
                    PanicHoger.My.MySettings.Default.svWallSelectType = "0"
                End Sub)
