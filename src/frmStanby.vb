@@ -182,8 +182,10 @@ Public Class frmStanby
         frmOption.Show()
     End Sub
     Private Sub menuClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuClose.Click
-        NotifyIcon1.Visible = False '終了処理をしないので削除
-        Application.Exit()
+        NotifyIcon1.Visible = False
+        ' Closing the panel runs its end processing (FormClosed), which then calls Application.Exit;
+        ' Mono's Application.Exit alone raises no FormClosed.
+        Me.Close()
 
     End Sub
     Private Sub Label1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)

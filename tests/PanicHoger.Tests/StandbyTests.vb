@@ -23,23 +23,26 @@ Public Class StandbyTests
     End Sub
 
     <Fact>
-    Public Sub ExitEmptiesTrashAndClearsRecentDocuments()
+    Public Sub ExitEmptiesTrashAndClearsRecentDocumentsOnlyWhenChosen()
         Ui.Run(Sub()
-                   Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
                    Dim share As String = Ui.DataDir & "share"
                    Environment.SetEnvironmentVariable("XDG_DATA_HOME", share)
-                   Directory.CreateDirectory(share & "/Trash/files/folder")
-                   Directory.CreateDirectory(share & "/Trash/info")
-                   File.WriteAllText(share & "/Trash/files/folder/a.txt", "a")
-                   File.WriteAllText(share & "/Trash/info/folder.trashinfo", "[Trash Info]")
-                   File.WriteAllText(share & "/recently-used.xbel", "<xbel/>")
-                   panel.menuRecycled.Checked = True
-                   panel.menuRecentDel.Checked = True
-                   panel.Close()
-                   Ui.Pump(200)
-                   Assert.Empty(Directory.GetFileSystemEntries(share & "/Trash/files"))
-                   Assert.Empty(Directory.GetFileSystemEntries(share & "/Trash/info"))
-                   Assert.False(File.Exists(share & "/recently-used.xbel"))
+                   For Each chosen As Boolean In {False, True}
+                       Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
+                       Directory.CreateDirectory(share & "/Trash/files/folder")
+                       Directory.CreateDirectory(share & "/Trash/info")
+                       File.WriteAllText(share & "/Trash/files/folder/a.txt", "a")
+                       File.WriteAllText(share & "/Trash/info/folder.trashinfo", "[Trash Info]")
+                       File.WriteAllText(share & "/recently-used.xbel", "<xbel/>")
+                       panel.menuRecycled.Checked = chosen
+                       panel.menuRecentDel.Checked = chosen
+                       panel.menuClose.PerformClick() ' 終了
+                       Ui.Pump(200)
+                       Assert.True(panel.IsDisposed)
+                       Assert.Equal(If(chosen, 0, 1), Directory.GetFileSystemEntries(share & "/Trash/files").Length)
+                       Assert.Equal(If(chosen, 0, 1), Directory.GetFileSystemEntries(share & "/Trash/info").Length)
+                       Assert.Equal(Not chosen, File.Exists(share & "/recently-used.xbel"))
+                   Next
                End Sub)
     End Sub
 
