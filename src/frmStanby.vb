@@ -111,7 +111,7 @@ Public Class frmStanby
                 End If
             Case 1
                 ' dsp holds the primary screen size, so a 1080-pixel-high screen triggers at Y >=
-                ' 1079, the last pixel row. dsp is filled only for positions 0 to 4.
+                ' 1079, the last pixel row. initRt fills dsp for every position.
                 If pos.Y >= dsp.Y - 1 Then
                     Call CloseSet()
                 Else
@@ -255,6 +255,9 @@ Public Class frmStanby
         ' CUT is a count and WallMax the last index. For example, CUT 3 gives WallMax 2.
         WallMax = CInt(GetINI("WALL", "CUT") - 1)
         PanicPos = My.MySettings.Default.svPanicPos
+        ' Filled before the licence dialog, during which Timer1 may already test a new edge.
+        dsp.Y = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
+        dsp.X = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
         PanicType = My.MySettings.Default.svPanicType
         clipflg = My.MySettings.Default.svClipCheck
         ' Mono saves a String setting still at its default as "" and reads "" back from then on;
@@ -321,8 +324,6 @@ Public Class frmStanby
         Me.BackgroundImage = Nothing
         Select Case PanicPos 'イベント条件設定
             Case 0, 1, 2, 3, 4 '00=上 01=下 02=左 03=右 04=４カ所
-                dsp.Y = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
-                dsp.X = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
             Case 5 'マスコット
                 Me.Label1.Visible = False
                 If My.MySettings.Default.svMascotFile.Equals("PanicHoger") Then

@@ -117,6 +117,27 @@ Public Class StandbyTests
     End Sub
 
     <Fact>
+    Public Sub OkFromClockToBottomFiresOnlyAtTheBottomEdge()
+        Ui.Run(Sub()
+                   Ui.Forms.frmStanby.Close()
+                   Ui.Pump(200)
+                   Ui.StartProgram(Sub() PanicHoger.My.MySettings.Default.svPanicPos = 6)
+                   Cursor.Position = New Point(500, 400)
+                   Ui.Forms.frmMain.Close() ' the start's pointer over the clock fired it
+                   Dim dialog As PanicHoger.frmOption = Ui.Options(0)
+                   Ui.Control(Of ComboBox)(dialog, "PanicPostion").SelectedIndex = 1
+                   Ui.LicenceKeys.Enqueue("wrong") ' the licence dialog waits a while, the pointer in the middle
+                   Ui.Press(dialog, "ADV")
+                   Assert.False(Ui.Forms.frmMain.Visible)
+                   Cursor.Position = New Point(500, Screen.PrimaryScreen.Bounds.Height - 1)
+                   Ui.Pump(300)
+                   Assert.True(Ui.Forms.frmMain.Visible)
+                   Cursor.Position = New Point(500, 400)
+                   Ui.Forms.frmMain.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StartWithTheCover()
         Ui.Run(Sub()
                    Ui.Forms.frmStanby.Close()
