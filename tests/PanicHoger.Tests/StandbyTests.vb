@@ -25,23 +25,22 @@ Public Class StandbyTests
     <Fact>
     Public Sub ExitEmptiesTrashAndClearsRecentDocumentsOnlyWhenChosen()
         Ui.Run(Sub()
-                   Dim share As String = Ui.DataDir & "share"
-                   Environment.SetEnvironmentVariable("XDG_DATA_HOME", share)
+                   Dim share As String = Ui.DataDir ' the run's XDG_DATA_HOME
                    For Each chosen As Boolean In {False, True}
                        Dim panel As PanicHoger.frmStanby = Ui.StartProgram()
-                       Directory.CreateDirectory(share & "/Trash/files/folder")
-                       Directory.CreateDirectory(share & "/Trash/info")
-                       File.WriteAllText(share & "/Trash/files/folder/a.txt", "a")
-                       File.WriteAllText(share & "/Trash/info/folder.trashinfo", "[Trash Info]")
-                       File.WriteAllText(share & "/recently-used.xbel", "<xbel/>")
+                       Directory.CreateDirectory(share & "Trash/files/folder")
+                       Directory.CreateDirectory(share & "Trash/info")
+                       File.WriteAllText(share & "Trash/files/folder/a.txt", "a")
+                       File.WriteAllText(share & "Trash/info/folder.trashinfo", "[Trash Info]")
+                       File.WriteAllText(share & "recently-used.xbel", "<xbel/>")
                        panel.menuRecycled.Checked = chosen
                        panel.menuRecentDel.Checked = chosen
                        panel.menuClose.PerformClick() ' 終了
                        Ui.Pump(200)
                        Assert.True(panel.IsDisposed)
-                       Assert.Equal(If(chosen, 0, 1), Directory.GetFileSystemEntries(share & "/Trash/files").Length)
-                       Assert.Equal(If(chosen, 0, 1), Directory.GetFileSystemEntries(share & "/Trash/info").Length)
-                       Assert.Equal(Not chosen, File.Exists(share & "/recently-used.xbel"))
+                       Assert.Equal(If(chosen, 0, 1), Directory.GetFileSystemEntries(share & "Trash/files").Length)
+                       Assert.Equal(If(chosen, 0, 1), Directory.GetFileSystemEntries(share & "Trash/info").Length)
+                       Assert.Equal(Not chosen, File.Exists(share & "recently-used.xbel"))
                    Next
                End Sub)
     End Sub

@@ -52,7 +52,7 @@ Friend Module Ui
         IO.Directory.CreateDirectory(DataDir & "Wall")
         IO.Directory.CreateDirectory(DataDir & "Icon")
         PanicHoger.mdINI.MyDir = DataDir
-        ' My.Settings' user.config too (Mono keeps it under XDG_DATA_HOME).
+        ' My.Settings' user.config too (Mono keeps it under XDG_DATA_HOME), and the trash.
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", DataDir)
         For Each a As Action In work.GetConsumingEnumerable()
             a()
