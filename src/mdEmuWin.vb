@@ -29,6 +29,9 @@ Module mdEmuWin
         Dim fileInfo As System.IO.FileInfo
         Dim fileIcon As System.Drawing.Icon
         Dim subItems() As String
+        ' A process or module that can't be read (elevated, other bitness, a remote X client) must
+        ' not throw out of this callback: the window is still listed, with the default icon.
+        On Error Resume Next
         ' Pumps messages once per window so the UI keeps responding during enumeration.
         Application.DoEvents()
         ' The exclusion list is read from the INI once per enumeration (frmClose_Load resets sw).
@@ -63,12 +66,12 @@ Module mdEmuWin
                     ' winhWnd receives the process id, not a window handle.
                     GetWindowThreadProcessId(hWnd, winhWnd)
                     process = process.GetProcessById(winhWnd)
-                    ' MainModule throws when the process's modules cannot be read, and nothing
-                    ' here catches it.
+                    ' MainModule throws when the process's modules cannot be read; On Error then
+                    ' leaves fileInfo Nothing and the icon WinLogo.
                     fileInfo = New System.IO.FileInfo(process.MainModule.FileName)
                     ' アプリケーションにより関連付けられたアイコンの取得
                     fileIcon = System.Drawing.SystemIcons.WinLogo
-                    subItems = New String() {stringBuilder.ToString, hWnd, process.Id}
+                    subItems = New String() {stringBuilder.ToString, hWnd, winhWnd}
                     item = New System.Windows.Forms.ListViewItem(subItems, 1)
                     If Not .ImageList2.Images.ContainsKey(fileInfo.Extension) Then
                         fileIcon = System.Drawing.Icon.ExtractAssociatedIcon(fileInfo.FullName)

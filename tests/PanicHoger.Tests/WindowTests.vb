@@ -20,8 +20,12 @@ Public Class WindowTests
         Ui.Run(Sub()
                    Ui.StartProgram()
                    Dim clock As Process = Ui.OtherWindow("Close Me")
+                   ' A window whose process can't be read here (a client on another machine) is listed too.
+                   Dim remote As Process = Ui.OtherWindow("Close Me Too")
+                   Process.Start("xprop", "-name ""Close Me Too"" -f _NET_WM_PID 32c -set _NET_WM_PID 4000000").WaitForExit()
                    Ui.Panic(2)
                    Assert.True(clock.WaitForExit(3000))
+                   Assert.True(remote.WaitForExit(3000))
                End Sub)
     End Sub
 
@@ -32,9 +36,12 @@ Public Class WindowTests
                    Dim clock As Process = Ui.OtherWindow("List Me")
                    Try
                        PanicHoger.mdPanic.PanicType = 0
+                       ' It opens where it was last moved to.
+                       PanicHoger.My.MySettings.Default.svClosePos = New Point(50, 60)
                        Dim list As PanicHoger.frmClose = Ui.Forms.frmClose
                        list.Show()
                        Ui.Pump(200)
+                       Assert.Equal(New Point(50, 60), list.Location)
                        Dim item As ListViewItem = list.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "List Me")
                        Assert.True(list.ImageList2.Images.ContainsKey(item.ImageKey))
                        item.Selected = True
