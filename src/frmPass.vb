@@ -23,11 +23,13 @@ Public Class frmPass
         On Error Resume Next
 
         'パスワードを読み込み
-        strPass = DecryptString(My.Settings.svPassWord, "panic")
+        ' An empty setting is the empty password, as in the options; a stored value that does not
+        ' decrypt leaves strPass Nothing, which matches no entry.
+        If My.Settings.svPassWord = "" Then strPass = "" Else strPass = DecryptString(My.Settings.svPassWord, "panic")
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.Return
-                If PassText.Text = strPass Then
+                If strPass IsNot Nothing AndAlso PassText.Text = strPass Then
                     frmClose.Show()
                     loginCount = 0
                     Me.Close()

@@ -60,6 +60,12 @@ Public Class KeyTests
                    Dim dialog As PanicHoger.frmPass = PasswordDialog(False)
                    Type(dialog, "no")
                    Assert.Equal("パスワードが一致しません。", dialog.Text)
+                   ' A stored value that does not decrypt matches nothing, not even an empty entry.
+                   Dim stored As String = PanicHoger.My.MySettings.Default.svPassWord
+                   PanicHoger.My.MySettings.Default.svPassWord = "damaged"
+                   Type(dialog, "")
+                   Assert.False(dialog.IsDisposed)
+                   PanicHoger.My.MySettings.Default.svPassWord = stored
                    Type(dialog, "pw")
                    Assert.True(dialog.IsDisposed)
                    Assert.True(Ui.Forms.frmClose.Visible)
