@@ -59,7 +59,9 @@ Public Class frmClose
         bolSWflg = My.Settings.svSwapFlg
         For Each Item In ListView1.Items
             ItemHwnd = Item.SubItems(0).Text
-            IntHwnd = CInt(Item.SubItems(1).Text)
+            ' An item whose handle does not convert is skipped, so it raises no error (see ErrEcit)
+            ' and no other window gets its action.
+            If Not Integer.TryParse(Item.SubItems(1).Text, IntHwnd) Then Continue For
             Select Case CloseType
                 Case 0 '終了
                     If Item.Checked Then
@@ -131,11 +133,14 @@ errWinEnd:
 #Region "ツールボタン＆リスト"
 
     Private Sub ToolStrip1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStrip1.MouseMove
-        ReleaseCapture()
-        ' ReleaseCapture followed by WM_NCLBUTTONDOWN with HTCAPTION (2) makes Windows treat the
-        ' mouse as if it were on the caption, so the borderless toolbar can be dragged from its
-        ' strip. The saved position is bound to svClosePos.
-        SendMessage(CInt(Me.Handle), 161, 2, 0) 'WM_NCLBUTTONDOWN, HTCAPTION
+        ' Only a move with the left button down is a drag; a plain hover leaves the buttons alone.
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            ReleaseCapture()
+            ' ReleaseCapture followed by WM_NCLBUTTONDOWN with HTCAPTION (2) makes Windows treat the
+            ' mouse as if it were on the caption, so the borderless toolbar can be dragged from its
+            ' strip. The saved position is bound to svClosePos.
+            SendMessage(CInt(Me.Handle), 161, 2, 0) 'WM_NCLBUTTONDOWN, HTCAPTION
+        End If
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
@@ -185,9 +190,11 @@ errWinEnd:
         End If
     End Sub
     Private Sub ListView1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseMove
-        ReleaseCapture()
-        ' Same caption-drag trick, so the form can also be moved from the list.
-        SendMessage(CInt(Me.Handle), 161, 2, 0) 'WM_NCLBUTTONDOWN, HTCAPTION
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            ReleaseCapture()
+            ' Same caption-drag trick, so the form can also be moved from the list.
+            SendMessage(CInt(Me.Handle), 161, 2, 0) 'WM_NCLBUTTONDOWN, HTCAPTION
+        End If
     End Sub
 
     Private Sub memJogai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memJogai.Click
