@@ -68,7 +68,10 @@ Public Class frmMain
                 WallCount += 1
                 If WallCount > WallMax Then WallCount = 0
                 WallFile = GetINI("WALL", "LIST" & WallCount)  '壁紙のファイル名
+                ' The replaced wallpaper is disposed, so it keeps no memory or file open.
+                Dim oldImage As Image = Me.BackgroundImage
                 Me.BackgroundImage = Bitmap.FromFile(WallFile.Replace("\", IO.Path.DirectorySeparatorChar))
+                If Me.BackgroundImage IsNot oldImage Then oldImage.Dispose()
 
             Case Keys.NumLock
                 ' CursorDspFlg starts False, so the first NumLock hides the cursor and later

@@ -73,9 +73,8 @@ Public Class frmOption
         Dim jg, jf As Integer
         If Len(MascotFile.Tag) > 0 Then
             Dim outfileName As String = (MyDir & "Icon\" & Path.GetFileName(MascotFile.Tag))
-            ' With no overwrite argument, File.Copy throws when a file of that name already exists
-            ' in Icon\.
-            File.Copy(MascotFile.Tag, outfileName)
+            ' A file of that name already in Icon\ is replaced by the dropped one.
+            File.Copy(MascotFile.Tag, outfileName, True)
         End If
 
         'Jogai 
@@ -465,6 +464,8 @@ Public Class frmOption
             If PictureBox1.Tag = 0 Then .Show()
 
 
+            ' The previous preview is disposed, so it keeps no wallpaper file open (削除 deletes it).
+            If .PictureBox1.Image IsNot Nothing Then .PictureBox1.Image.Dispose()
             .PictureBox1.Image = Nothing
             .PictureBox1.Image = Image.FromFile(WallList.Items(WallList.SelectedIndex).Replace("\", IO.Path.DirectorySeparatorChar))
             .TopMost = True

@@ -31,6 +31,10 @@ Public Class OptionsTests
                    Using b As New Bitmap(30, 20)
                        b.Save(source, Imaging.ImageFormat.Png)
                    End Using
+                   ' An older mascot of the same name in Icon is replaced.
+                   Using b As New Bitmap(10, 10)
+                       b.Save(Ui.DataDir & "Icon/dropped.png", Imaging.ImageFormat.Png)
+                   End Using
                    Dim dialog As PanicHoger.frmOption = Ui.Options(0)
                    ' The exclusion list: type + Enter adds, a selected entry is replaced.
                    Dim jogai As ComboBox = Ui.Control(Of ComboBox)(dialog, "JogaiList")
