@@ -44,7 +44,9 @@ Public Class ResizablePictureBox
             Dim _adjustPoint As Size = SystemInformation.FrameBorderSize
             ' Translate the X and Y coordinates.
             Dim _clientPoint As Point
-            _clientPoint = PointToClient(New Point(m.LParam.ToInt32()))
+            ' The point is the low 32 bits, signed; ToInt32 overflows on a 64-bit process when Y is
+            ' negative (a screen above the primary one).
+            _clientPoint = PointToClient(New Point(CInt(m.LParam.ToInt64() << 32 >> 32)))
             ' Anything not on an edge reports Caption, so a drag inside the box moves it.
             m.Result = New IntPtr(HitTest.Caption)
             Dim _rect As Rectangle = DisplayRectangle

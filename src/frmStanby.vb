@@ -58,7 +58,9 @@ Public Class frmStanby
         '二重起動防止
         If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
             MsgBox("既に起動中です。", MsgBoxStyle.Exclamation)
-            Application.Exit()
+            ' End stops here: Application.Exit let Load go on, and its FormClosed ran the running
+            ' one's exit clean-ups.
+            End
         End If
 
         Call initRt()
