@@ -121,9 +121,9 @@ ErrEcit:
         ' the close request.
         rc = ShowWindow(CType(intHwnd, IntPtr), SW_MINIMIZE)
         If My.Settings.svKyouseiFlg Then
-            PostMessage(intHwnd, 18, 0, 0) 'WM_QUIT
+            PostMessage(intHwnd, WM_QUIT, 0, 0)
         Else
-            PostMessage(intHwnd, 16, 0, 0) 'WM_CLOSE
+            PostMessage(intHwnd, WM_CLOSE, 0, 0)
         End If
         Exit Sub
 errWinEnd:
@@ -139,7 +139,7 @@ errWinEnd:
             ' ReleaseCapture followed by WM_NCLBUTTONDOWN with HTCAPTION (2) makes Windows treat the
             ' mouse as if it were on the caption, so the borderless toolbar can be dragged from its
             ' strip. The saved position is bound to svClosePos.
-            SendMessage(CInt(Me.Handle), 161, 2, 0) 'WM_NCLBUTTONDOWN, HTCAPTION
+            SendMessage(CInt(Me.Handle), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ errWinEnd:
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ReleaseCapture()
             ' Same caption-drag trick, so the form can also be moved from the list.
-            SendMessage(CInt(Me.Handle), 161, 2, 0) 'WM_NCLBUTTONDOWN, HTCAPTION
+            SendMessage(CInt(Me.Handle), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
     End Sub
 
@@ -257,10 +257,8 @@ errWinEnd:
                     Application.DoEvents()
                 End If
 
-                ' -1 is HWND_TOPMOST. The flags 512|1|2 are
-                ' SWP_NOOWNERZORDER|SWP_NOSIZE|SWP_NOMOVE, so the window is raised above others
-                ' without changing its size or position.
-                SetWindowPos(IntHwnd, -1, 0, 0, 0, 0, 512 Or 1 Or 2)
+                ' The window is raised above others without changing its size or position.
+                SetWindowPos(IntHwnd, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOOWNERZORDER Or SWP_NOSIZE Or SWP_NOMOVE)
                 Call SetForegroundWindow(IntHwnd)
 
                 TasukuBar(0)
@@ -272,8 +270,8 @@ errWinEnd:
 #End Region
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        Const SC_TASKLIST As Integer = &HF130 'スタートメニューを表示
-        SendMessage(CInt(Me.Handle), 274, SC_TASKLIST, 0) 'WM_SYSCOMMAND
+        'スタートメニューを表示
+        SendMessage(CInt(Me.Handle), WM_SYSCOMMAND, SC_TASKLIST, 0)
         frmMain.TopMost = False
         TasukuBar(0)
     End Sub

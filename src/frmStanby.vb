@@ -18,7 +18,7 @@ Public Class frmStanby
         '終了時の処理
         If menuRecentDel.Checked Then
             ' Passing no path asks the shell to clear the recent documents list.
-            mdApi.SHAddToRecentDocs(2, CInt(vbNullString))
+            mdApi.SHAddToRecentDocs(SHARD_PATH, 0)
         End If
         If menuRecycled.Checked Then
             fhWnd = CInt(Me.Handle)
@@ -28,7 +28,7 @@ Public Class frmStanby
         End If
 
         If My.MySettings.Default.svRecentFlg = True Then
-            mdApi.SHAddToRecentDocs(2, CInt(vbNullString))
+            mdApi.SHAddToRecentDocs(SHARD_PATH, 0)
         End If
         If My.MySettings.Default.svGomiFlg Then
             fhWnd = CInt(Me.Handle)
@@ -91,7 +91,7 @@ Public Class frmStanby
             ' WM_NCLBUTTONDOWN with HTCAPTION (2) makes the borderless panel drag as if its title
             ' bar were grabbed. ReleaseCapture must come first so the system can take over the
             ' mouse.
-            SendMessage(CInt(Me.Handle), &HA1S, 2, CInt(Nothing))
+            SendMessage(CInt(Me.Handle), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
     End Sub
 
@@ -195,7 +195,7 @@ Public Class frmStanby
 
         If My.Computer.Keyboard.ShiftKeyDown Then
             ReleaseCapture()
-            SendMessage(CInt(Me.Handle), &HA1S, 2, CInt(Nothing))
+            SendMessage(CInt(Me.Handle), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
     End Sub
     Private Sub SetMenu(ByVal wpanictype As Byte)
@@ -246,7 +246,7 @@ Public Class frmStanby
 
         If My.Computer.Keyboard.ShiftKeyDown Then
             ReleaseCapture()
-            SendMessage(CInt(Me.Handle), &HA1S, 2, CInt(Nothing))
+            SendMessage(CInt(Me.Handle), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
     End Sub
     Friend Sub initRt()

@@ -12,7 +12,7 @@ Module mdPanic
     Public Sub OpenApp(ByVal frm As System.Windows.Forms.Form)
         On Error GoTo jiko
         If AppOpenHwnd > 0 Then
-            SetWindowPos(AppOpenHwnd, -1, 0, 0, 0, 0, 3 Or &H200)
+            SetWindowPos(AppOpenHwnd, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOSIZE Or SWP_NOMOVE Or SWP_NOOWNERZORDER)
             SetForegroundWindow(AppOpenHwnd)
             Exit Sub
         End If
@@ -31,7 +31,7 @@ Module mdPanic
         p.Start()
         p.WaitForInputIdle()
         AppOpenHwnd = p.MainWindowHandle
-        SetWindowPos(p.MainWindowHandle, -1, 0, 0, 0, 0, 3 Or &H200)
+        SetWindowPos(p.MainWindowHandle, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOSIZE Or SWP_NOMOVE Or SWP_NOOWNERZORDER)
         SetForegroundWindow(p.MainWindowHandle)
         Exit Sub
 jiko:
