@@ -53,12 +53,10 @@ Public Class frmClose
     Private Sub WindowClose(ByVal CloseType As Byte)
         On Error GoTo ErrEcit
         Dim IntHwnd As Integer
-        Dim Item As ListViewItem, ItemHwnd As String, Apprc As Integer
-        ItemHwnd = String.Empty
+        Dim Item As ListViewItem
         Dim bolSWflg As Boolean
         bolSWflg = My.Settings.svSwapFlg
         For Each Item In ListView1.Items
-            ItemHwnd = Item.SubItems(0).Text
             ' An item whose handle does not convert is skipped, so it raises no error (see ErrEcit)
             ' and no other window gets its action.
             If Not Integer.TryParse(Item.SubItems(1).Text, IntHwnd) Then Continue For
@@ -71,21 +69,21 @@ Public Class frmClose
                     ' With svSwapFlg set, each window toggles on its own state instead.
                     If bolSWflg = True Then
                         If (IsIconic(IntHwnd) <> 0) Then
-                            Apprc = ShowWindow(CType(IntHwnd, IntPtr), SW_RESTORE)
+                            ShowWindow(CType(IntHwnd, IntPtr), SW_RESTORE)
                         Else
-                            Apprc = ShowWindow(CType(IntHwnd, IntPtr), SW_MINIMIZE)
+                            ShowWindow(CType(IntHwnd, IntPtr), SW_MINIMIZE)
                         End If
                     Else
                         If My.Settings.svMouseKirikae = True Then
                             If minicon = True Then
                                 If (IsIconic(IntHwnd) <> 0) Then
-                                    Apprc = ShowWindow(CType(IntHwnd, IntPtr), SW_RESTORE)
+                                    ShowWindow(CType(IntHwnd, IntPtr), SW_RESTORE)
                                 End If
                             Else
-                                Apprc = ShowWindow(CType(IntHwnd, IntPtr), SW_MINIMIZE)
+                                ShowWindow(CType(IntHwnd, IntPtr), SW_MINIMIZE)
                             End If
                         Else
-                            Apprc = ShowWindow(CType(IntHwnd, IntPtr), SW_MINIMIZE)
+                            ShowWindow(CType(IntHwnd, IntPtr), SW_MINIMIZE)
                         End If
                     End If
                 Case 2
@@ -114,12 +112,11 @@ ErrEcit:
     End Sub
     Private Sub ApplicationClose(ByVal intHwnd As Integer)
         On Error GoTo errWinEnd
-        Dim rc As Integer
 
         ' The window is minimized first, then the message is posted without waiting for the
         ' target. WM_QUIT ends its message loop, while WM_CLOSE lets the application respond to
         ' the close request.
-        rc = ShowWindow(CType(intHwnd, IntPtr), SW_MINIMIZE)
+        ShowWindow(CType(intHwnd, IntPtr), SW_MINIMIZE)
         If My.Settings.svKyouseiFlg Then
             PostMessage(intHwnd, WM_QUIT, 0, 0)
         Else
@@ -163,9 +160,7 @@ errWinEnd:
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If frmStanby.menuRecycled.Checked = True Then
-            Dim IntWin As Integer = CInt(Me.Handle)
-            Dim ZZZZ As String = ""
-            SHEmptyRecycleBin(IntWin, ZZZZ, 7)
+            SHEmptyRecycleBin(CInt(Me.Handle), "", 7)
         End If
 
     End Sub
@@ -240,10 +235,9 @@ errWinEnd:
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         On Error Resume Next
-        Dim Item As ListViewItem, ItemHwnd As String, Apprc As Integer
+        Dim Item As ListViewItem
         Dim IntHwnd As Integer
         For Each Item In ListView1.CheckedItems
-            ItemHwnd = Item.SubItems(0).Text
             IntHwnd = CInt(Item.SubItems(1).Text)
             With frmMain
 
@@ -252,7 +246,7 @@ errWinEnd:
                 .TopLevel = True
 
                 If (IsIconic(IntHwnd) <> 0) Then
-                    Apprc = ShowWindow(CType(IntHwnd, IntPtr), SW_RESTORE)
+                    ShowWindow(CType(IntHwnd, IntPtr), SW_RESTORE)
                     ' Lets pending messages run after the restore, before the window is raised.
                     Application.DoEvents()
                 End If

@@ -1,4 +1,3 @@
-Imports System.Management
 ''' <summary>
 ''' Full-screen cover; Label1's Azure area becomes see-through once it is the TransparencyKey.
 ''' </summary>
@@ -39,7 +38,7 @@ Public Class frmMain
                 Randomize()
                 ' CByte rounds, so WallMax itself can come out: WallMax 5, Rnd 0.95 gives 4.75,
                 ' then 5.
-                WallCount = CByte(CSng(WallMax * Rnd()))
+                WallCount = CByte(WallMax * Rnd())
         End Select
         WallFile = GetINI("WALL", "LIST" & WallCount)  '壁紙のファイル名
         Call TasukuBar(1)

@@ -141,11 +141,9 @@ Public Class frmOption
         With ofd
             .Filter = "All Files (*.*)|*.*"
             .Title = "実行するファイルを選択して下さい。"
-            Dim dirst As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-            .InitialDirectory = dirst
+            .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
 
-            Dim chk As Boolean = (.ShowDialog() = DialogResult.OK)
-            If chk Then
+            If .ShowDialog() = DialogResult.OK Then
                 OpenAppName.Text = .FileName
             End If
             .Dispose()

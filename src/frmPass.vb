@@ -2,14 +2,13 @@ Public Class frmPass
     Dim loginCount As Byte
 
     Public Declare Function LockWorkStation Lib "user32.dll" () As Integer
-    Dim lngLock As Integer
 
     Private Sub frmPass_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
     Private Sub frmPass_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control And e.Alt Then
-            lngLock = LockWorkStation()
+            LockWorkStation()
             Exit Sub
         End If
     End Sub
@@ -17,7 +16,6 @@ Public Class frmPass
     End Sub
     Private Sub PassText_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles PassText.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim strPass As String
 
         On Error Resume Next

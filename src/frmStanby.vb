@@ -13,27 +13,21 @@ Public Class frmStanby
 
     Private Sub frmStanby_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         '終了処理
-        Dim fhWnd As Integer
-        Dim res As String
         '終了時の処理
         If menuRecentDel.Checked Then
             ' Passing no path asks the shell to clear the recent documents list.
             mdApi.SHAddToRecentDocs(SHARD_PATH, 0)
         End If
         If menuRecycled.Checked Then
-            fhWnd = CInt(Me.Handle)
-            res = ""
             ' Flags 7 combine no confirmation, no progress window and no sound.
-            mdApi.SHEmptyRecycleBin(fhWnd, res, 7)
+            mdApi.SHEmptyRecycleBin(CInt(Me.Handle), "", 7)
         End If
 
         If My.MySettings.Default.svRecentFlg = True Then
             mdApi.SHAddToRecentDocs(SHARD_PATH, 0)
         End If
         If My.MySettings.Default.svGomiFlg Then
-            fhWnd = CInt(Me.Handle)
-            res = ""
-            mdApi.SHEmptyRecycleBin(fhWnd, res, 7)
+            mdApi.SHEmptyRecycleBin(CInt(Me.Handle), "", 7)
         End If
 
         ' Hiding the tray icon before exit keeps a stale icon from lingering in the notification
@@ -172,7 +166,7 @@ Public Class frmStanby
                 If Me.Tag = 0 Then
                     frmClose.Show()
                     frmClose.Hide()
-                    Me.Tag = CObj(1)
+                    Me.Tag = 1
                 End If
         End Select
 
@@ -318,9 +312,9 @@ Public Class frmStanby
 
         menuRecentDel.Checked = My.MySettings.Default.svRecentFlg
         menuRecycled.Checked = My.MySettings.Default.svGomiFlg
-        PanicType = CType(My.MySettings.Default.svPanicType, Byte)
+        PanicType = My.MySettings.Default.svPanicType
         Call SetMenu(My.MySettings.Default.svPanicType)
-        PanicPos = CType(My.MySettings.Default.svPanicPos, Byte)
+        PanicPos = My.MySettings.Default.svPanicPos
 
         ' The image is cleared so that only mascot mode shows one.
         Me.BackgroundImage = Nothing

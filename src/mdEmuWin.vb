@@ -19,9 +19,7 @@ Module mdEmuWin
     ''' </summary>
     Public Function EnumerateWindows(ByVal hWnd As IntPtr, ByVal lParam As Integer) As Integer
         Dim stringBuilder As New System.Text.StringBuilder(4096)
-        Dim titl As String = String.Empty
         Dim i As Integer
-        Dim list As System.Windows.Forms.ListView 'frmClose
         Dim item As System.Windows.Forms.ListViewItem
         Dim process As System.Diagnostics.Process
         Dim procId As Integer

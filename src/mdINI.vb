@@ -13,29 +13,23 @@ Module mdINI
         ' Mono writes, then fails to hand back a Nothing key or value: the write stands.
         On Error Resume Next
         Dim IniFileName As String = MyDir & iniFilePath
-        Dim ret As Integer
-        ret = WritePrivateProfileString(AppName, KeyName, Value, IniFileName)
+        WritePrivateProfileString(AppName, KeyName, Value, IniFileName)
 
     End Sub
 
     Public Function GetINI(ByVal AppName As String, ByVal KeyName As String) As String
         Dim sb As StringBuilder = New StringBuilder(1024)
-        Dim retrunstr As String
-        Dim ret As Integer
         Dim DefString As String = ""
         Dim IniFileName As String = MyDir & iniFilePath
-        ret = GetPrivateProfileString(AppName, KeyName, DefString, sb, sb.Capacity, IniFileName)
-        retrunstr = sb.ToString()
-        Return retrunstr
+        GetPrivateProfileString(AppName, KeyName, DefString, sb, sb.Capacity, IniFileName)
+        Return sb.ToString()
     End Function
 
     Public Function GetIniInt(ByVal AppName As String, ByVal KeyName As String) As Integer
         Dim DefInt As Integer = 0
-        Dim retInt As Integer
 
         Dim IniFileName As String = MyDir & iniFilePath
-        retInt = GetPrivateProfileInt(AppName, KeyName, DefInt, IniFileName)
-        Return retInt
+        Return GetPrivateProfileInt(AppName, KeyName, DefInt, IniFileName)
     End Function
 
 End Module
