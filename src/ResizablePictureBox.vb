@@ -41,7 +41,7 @@ Public Class ResizablePictureBox
 
         If (m.Msg = WM_NCHITTEST) Then
             ' Windows is requesting Border status
-            Dim _adjustPoint As Size = SystemInformation.FrameBorderSize
+            Dim _borderSize As Size = SystemInformation.FrameBorderSize
             ' Translate the X and Y coordinates.
             Dim _clientPoint As Point
             ' The point is the low 32 bits, signed; ToInt32 overflows on a 64-bit process when Y is
@@ -53,7 +53,7 @@ Public Class ResizablePictureBox
             ' Side edges are tested before top and bottom. A point that is on both gets a side or
             ' corner code. For example, with a border width of 4 and a width of 200, X <= 4 is
             ' Left and X >= 196 is Right.
-            If _clientPoint.X <= _adjustPoint.Width Then
+            If _clientPoint.X <= _borderSize.Width Then
                 ' Left
                 m.Result = New IntPtr(HitTest.Left)
                 ' Corners extend 16 pixels along each edge, independent of the border size.
@@ -64,7 +64,7 @@ Public Class ResizablePictureBox
                     ' Bottom/Left
                     m.Result = New IntPtr(HitTest.BottomLeft)
                 End If
-            ElseIf _clientPoint.X + _adjustPoint.Width >= _
+            ElseIf _clientPoint.X + _borderSize.Width >= _
                 ClientRectangle.Width Then
                 ' Right
                 m.Result = New IntPtr(HitTest.Right)
@@ -75,7 +75,7 @@ Public Class ResizablePictureBox
                     ' Bottom/Right
                     m.Result = New IntPtr(HitTest.BottomRight)
                 End If
-            ElseIf _clientPoint.Y <= _adjustPoint.Height Then
+            ElseIf _clientPoint.Y <= _borderSize.Height Then
                 ' Top
                 m.Result = New IntPtr(HitTest.Top)
                 If _clientPoint.X <= 16 Then
@@ -85,7 +85,7 @@ Public Class ResizablePictureBox
                     ' Top/Right
                     m.Result = New IntPtr(HitTest.TopRight)
                 End If
-            ElseIf _clientPoint.Y + _adjustPoint.Height >= _
+            ElseIf _clientPoint.Y + _borderSize.Height >= _
                 ClientRectangle.Height Then
                 ' Bottom
                 m.Result = New IntPtr(HitTest.Bottom)

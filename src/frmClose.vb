@@ -51,13 +51,13 @@ Public Class frmClose
     ''' closes every listed window. Column 1 holds the handle as decimal text.
     ''' </summary>
     Private Sub WindowClose(ByVal CloseType As Byte)
-        On Error GoTo ErrEcit
+        On Error GoTo ErrExit
         Dim IntHwnd As Integer
         Dim Item As ListViewItem
         Dim bolSWflg As Boolean
         bolSWflg = My.Settings.svSwapFlg
         For Each Item In ListView1.Items
-            ' An item whose handle does not convert is skipped, so it raises no error (see ErrEcit)
+            ' An item whose handle does not convert is skipped, so it raises no error (see ErrExit)
             ' and no other window gets its action.
             If Not Integer.TryParse(Item.SubItems(1).Text, IntHwnd) Then Continue For
             Select Case CloseType
@@ -103,7 +103,7 @@ Public Class frmClose
                 Me.Close()
         End Select
         Exit Sub
-ErrEcit:
+ErrExit:
         MsgBox(ErrorToString() & Err.ToString)
         ' After an error, the remaining items are closed regardless of their check state, and the
         ' form finishes as in a close.

@@ -320,7 +320,7 @@ Public Class frmOption
     ''' rflg 0 moves the selected entry up and any other value moves it down. Only the lowest
     ''' selected entry is swapped, and the selection follows it.
     ''' </summary>
-    Private Sub List1UpDown(ByVal rflg As Byte)
+    Private Sub WallListUpDown(ByVal rflg As Byte)
         On Error Resume Next
         Dim i, j As Integer
         Dim s As String
@@ -346,11 +346,11 @@ Public Class frmOption
     End Sub
 
     Private Sub UpBT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpBT.Click
-        List1UpDown(0)
+        WallListUpDown(0)
     End Sub
 
     Private Sub DownBT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownBT.Click
-        List1UpDown(1)
+        WallListUpDown(1)
     End Sub
 
     Private Sub DelBT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelBT.Click
@@ -421,7 +421,7 @@ Public Class frmOption
 
 #Region ""
 
-    Private Sub OpenApp_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles OpenAppName.DragDrop
+    Private Sub OpenAppName_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles OpenAppName.DragDrop
 
         OpenAppName.Text = Nothing
         ' Only the first dropped file is used.
@@ -436,7 +436,7 @@ Public Class frmOption
 
     End Sub
 
-    Private Sub OpenApp_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles OpenAppName.DragEnter
+    Private Sub OpenAppName_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles OpenAppName.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         End If
@@ -714,7 +714,7 @@ endflg:
         If Not PanicType0.Checked Then Panel2.Enabled = ClikIconChenge.Checked
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MouseKirikae.CheckedChanged
+    Private Sub MouseKirikae_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MouseKirikae.CheckedChanged
 
     End Sub
 End Class

@@ -24,7 +24,7 @@ Partial Class frmStanby
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.mMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.memuOption = New System.Windows.Forms.ToolStripMenuItem
+        Me.menuOption = New System.Windows.Forms.ToolStripMenuItem
         Me.menuEndsyori = New System.Windows.Forms.ToolStripMenuItem
         Me.menuRecentDel = New System.Windows.Forms.ToolStripMenuItem
         Me.menuRecycled = New System.Windows.Forms.ToolStripMenuItem
@@ -56,16 +56,16 @@ Partial Class frmStanby
         '
         'mMenu
         '
-        Me.mMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.memuOption, Me.menuEndsyori, Me.menuHelp, Me.menuClose})
+        Me.mMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menuOption, Me.menuEndsyori, Me.menuHelp, Me.menuClose})
         Me.mMenu.Name = "ContextMenuStrip1"
         Me.mMenu.Size = New System.Drawing.Size(153, 114)
         '
-        'memuOption
+        'menuOption
         '
-        Me.memuOption.Image = CType(resources.GetObject("memuOption.Image"), System.Drawing.Image)
-        Me.memuOption.Name = "memuOption"
-        Me.memuOption.Size = New System.Drawing.Size(152, 22)
-        Me.memuOption.Text = "設定"
+        Me.menuOption.Image = CType(resources.GetObject("menuOption.Image"), System.Drawing.Image)
+        Me.menuOption.Name = "menuOption"
+        Me.menuOption.Size = New System.Drawing.Size(152, 22)
+        Me.menuOption.Text = "設定"
         '
         'menuEndsyori
         '
@@ -240,7 +240,7 @@ Partial Class frmStanby
     Friend WithEvents ACLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ヘルプToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mClose As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents memuOption As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuOption As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuClose As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label1 As System.Windows.Forms.Label

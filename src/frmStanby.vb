@@ -173,7 +173,7 @@ Public Class frmStanby
     End Sub
    
 
-    Private Sub memuOption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memuOption.Click
+    Private Sub menuOption_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuOption.Click
         'オプション設定
         frmOption.Show()
     End Sub
@@ -226,9 +226,9 @@ Public Class frmStanby
         If My.MySettings.Default.svClikIconChenge Then
             If e.Button = MouseButtons.Left Then
                 ' The type cycles 0, 1, 2, then back to 0.
-                Dim wwPanicType As Byte = PanicType + 1
-                If wwPanicType > 2 Then wwPanicType = 0
-                Call SetMenu(wwPanicType)
+                Dim nextPanicType As Byte = PanicType + 1
+                If nextPanicType > 2 Then nextPanicType = 0
+                Call SetMenu(nextPanicType)
             End If
 
         End If
@@ -294,17 +294,17 @@ Public Class frmStanby
         End If
 
         '待機パネルの位置チェック
-        Dim nn, mm As Integer
+        Dim screenHeight, screenWidth As Integer
         ' A position of (0,0) means none was ever saved. The clock label is then placed in the
         ' bottom-right corner over the taskbar strip. For example, a screen height of 1080 with a
         ' working area of 1040 gives a height of 40 and a Top of 1040.
         If My.MySettings.Default.svLabelPos.X = 0 And My.MySettings.Default.svLabelPos.Y = 0 Then
-            nn = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
-            mm = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
+            screenHeight = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
+            screenWidth = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
             With frmMain.Label1
-                .Height = nn - SystemInformation.WorkingArea.Height
-                .Top = nn - .Height
-                .Left = mm - .Width
+                .Height = screenHeight - SystemInformation.WorkingArea.Height
+                .Top = screenHeight - .Height
+                .Left = screenWidth - .Width
                 My.MySettings.Default.svLabelPos = .Location
                 My.MySettings.Default.svLabelSize = .Size
             End With

@@ -58,18 +58,15 @@ Module mdEmuWin
                 Next
             End If
             If jSelect = 0 Then
-                Dim winhWnd As Integer ' hWnd
                 With frmClose
-                    process = New System.Diagnostics.Process()
-                    ' winhWnd receives the process id, not a window handle.
-                    GetWindowThreadProcessId(hWnd, winhWnd)
-                    process = process.GetProcessById(winhWnd)
+                    GetWindowThreadProcessId(hWnd, procId)
+                    process = System.Diagnostics.Process.GetProcessById(procId)
                     ' MainModule throws when the process's modules cannot be read; On Error then
                     ' leaves fileInfo Nothing and the icon WinLogo.
                     fileInfo = New System.IO.FileInfo(process.MainModule.FileName)
                     ' アプリケーションにより関連付けられたアイコンの取得
                     fileIcon = System.Drawing.SystemIcons.WinLogo
-                    subItems = New String() {stringBuilder.ToString, hWnd, winhWnd}
+                    subItems = New String() {stringBuilder.ToString, hWnd, procId}
                     item = New System.Windows.Forms.ListViewItem(subItems, 1)
                     If Not .ImageList2.Images.ContainsKey(fileInfo.Extension) Then
                         fileIcon = System.Drawing.Icon.ExtractAssociatedIcon(fileInfo.FullName)

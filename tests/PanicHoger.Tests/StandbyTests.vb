@@ -108,7 +108,7 @@ Public Class StandbyTests
                    Assert.Equal(0, CInt(PanicHoger.mdPanic.PanicType))
                    PanicHoger.My.MySettings.Default.svClikIconChenge = True
                    panel.menuHelp.PerformClick() ' no help viewer here: the call must not fail
-                   panel.memuOption.PerformClick()
+                   panel.menuOption.PerformClick()
                    Ui.Pump(200)
                    Assert.True(Ui.Forms.frmOption.Visible)
                    Ui.Forms.frmOption.Close()
