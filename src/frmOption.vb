@@ -127,8 +127,7 @@ Public Class frmOption
         My.Settings.Save()
         System.Windows.Forms.Clipboard.Clear()
         Dim msg As String = "設定を保存しました。(^o^)　"
-        ' 16 Or 32 gives 48, which MsgBox shows with the exclamation icon.
-        MsgBox(msg, vbCritical Or vbQuestion Or vbSystemModal)
+        MsgBox(msg, vbExclamation Or vbSystemModal)
         Me.Close()
 
         Call frmStanby.initRt()
@@ -519,7 +518,7 @@ endflg:
         Dim msg As String
         msg = JogaiList.SelectedItem & "除外リストから削除しますか？"
 
-        If MsgBox(msg, vbCritical Or vbQuestion Or vbYesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
+        If MsgBox(msg, vbExclamation Or vbYesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
             If JogaiList.SelectedIndex >= 0 Then
                 JogaiList.Items.RemoveAt(JogaiList.SelectedIndex)
             End If
@@ -653,7 +652,7 @@ endflg:
 
         My.Settings.Save()
 
-        MsgBox(MsgSt, MsgBoxStyle.Critical + MsgBoxStyle.Question + vbSystemModal)
+        MsgBox(MsgSt, MsgBoxStyle.Exclamation + vbSystemModal)
 
         Me.Close()
     End Sub
